@@ -702,7 +702,7 @@ Class MainWindow
             If dt.Rows.Count > 0 Then
 
                 ' The remote connection is opened only when there are rows to send.
-                cnWeb = New SqlConnection("Data Source=tickets-db.example;Initial Catalog=Taltelor2;Persist Security Info=True;User ID=<db-user>;Password=<db-password>")
+                cnWeb = New SqlConnection(My.MySettings.Default.dbWebConnectionString)
                 cnWeb.Open()
 
                 Dim cmd As New SqlCommand

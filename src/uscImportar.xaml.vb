@@ -315,6 +315,13 @@ Partial Public Class uscImport
 
     End Sub
 
+    Private Sub chkImportAuto_Checked(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
+
+        numImportTime.IsEnabled = True
+        SetImportStatus(ImportStatus.Wait)
+
+    End Sub
+
     Private Sub chkImportAuto_Unchecked(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles chkImportAuto.Unchecked
 
         numImportTime.IsEnabled = False
@@ -595,6 +602,27 @@ Partial Public Class uscImport
 #End Region
 
 #Region "Timer"
+
+    ''' <summary>
+    ''' Keeps the status that btnImport_Click reads. After a run (Iddle) or when the countdown
+    ''' starts (Wait), automatic import counts numImportTime seconds down to the next Import.
+    ''' </summary>
+    Private Sub SetImportStatus(ByVal status As ImportStatus)
+
+        _status = status
+        If (status = ImportStatus.Wait OrElse status = ImportStatus.Iddle) AndAlso chkImportAuto.IsChecked Then
+            _Time = New TimeSpan(0, 0, CInt(Val(numImportTime.Text)))
+            timer.Start()
+        End If
+
+    End Sub
+
+    Private Sub numImportTime_ValueChanged(ByVal sender As Object, ByVal e As System.Windows.Controls.TextChangedEventArgs)
+
+        ' A new wait restarts a running countdown from it.
+        If timer.IsEnabled Then SetImportStatus(ImportStatus.Wait)
+
+    End Sub
 
     Private Sub timer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timer.Tick
 

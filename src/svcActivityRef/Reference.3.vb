@@ -209,6 +209,34 @@ Namespace svcActivityRef
         Suspended = 3
     End Enum
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.CashRegisterType", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesCashRegisterType
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Cash = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        PDV = 2
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.WarehouseType", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesWarehouseType
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Stock = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Seller = 2
+    End Enum
+    
     ''' <summary>
     ''' ConfigurationName must match the contract attribute of the endpoint elements in
     ''' configuration. Otherwise no endpoint is found for this interface.

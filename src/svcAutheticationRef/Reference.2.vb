@@ -228,4 +228,17 @@ Namespace svcAutheticationRef
         Ecommerce = 3
     End Enum
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.WarehouseType", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesWarehouseType
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Stock = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Seller = 2
+    End Enum
 End Namespace

@@ -218,6 +218,20 @@ Namespace svcCalendarRef
         Inactive = 2
     End Enum
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.AttractionStatus", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesAttractionStatus
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Active = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Inactive = 2
+    End Enum
+    
     ''' <summary>
     ''' Members travel by name, and the numbers matter only inside this client. A renamed member
     ''' breaks the exchange even if its value stays the same.
@@ -237,6 +251,20 @@ Namespace svcCalendarRef
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
         Suspended = 3
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.CashRegisterType", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesCashRegisterType
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Cash = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        PDV = 2
     End Enum
     
     ''' <summary>

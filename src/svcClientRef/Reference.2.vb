@@ -219,6 +219,20 @@ Namespace svcClientRef
         Suspended = 3
     End Enum
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SimpleTypes.CashRegisterType", [Namespace]:="http://schemas.datacontract.org/2004/07/Taltelor.Model")>  _
+    Public Enum SimpleTypesCashRegisterType
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Null = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Cash = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        PDV = 2
+    End Enum
+    
     ''' <summary>
     ''' PDV, POS and Ecommerce must keep these exact spellings to match the server, because the
     ''' names are what go on the wire.
