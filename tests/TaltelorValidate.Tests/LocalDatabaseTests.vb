@@ -60,6 +60,18 @@ Public Class LocalDatabaseTests
         Return Execute("UPDATE Tickets SET Used = 1, UsedDate = getdate(), UploadUsed = 1 WHERE Code = @Code", "@Code", code)
     End Function
 
+    Private Shared Function ColumnNames(ByVal table As DataTable) As String()
+        Return table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray()
+    End Function
+
+    Private Shared Function ReportFields(ByVal reportID As String) As String()
+        Dim rdl As XNamespace = "http://schemas.microsoft.com/sqlserver/reporting/2008/01/reportdefinition"
+        Using stream = GetType(Taltelor.Validate.svcTicketRef.TicketClient).Assembly.GetManifestResourceStream(reportID)
+            Dim dataSet = XDocument.Load(stream).Descendants(rdl + "DataSet").Single(Function(d) d.@Name = "dsReport")
+            Return dataSet.Descendants(rdl + "Field").Select(Function(f) f.@Name).ToArray()
+        End Using
+    End Function
+
     <Fact>
     Public Sub DefaultConnectionStringOpensTheFileBesideTheProgram()
         Dim cs = ConfigurationManager.ConnectionStrings("Taltelor.Validate.My.MySettings.dbValidateConnectionString").ConnectionString
@@ -174,6 +186,10 @@ Public Class LocalDatabaseTests
                        "ORDER BY DataLeitura ")
         Assert.Equal({"B1", "A1"}, log.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Codigo"))))
         Assert.Equal(New Date(2024, 5, 10, 20, 0, 0), log.Rows(0)("DataLeitura"))
+
+        ' Each embedded report's dataset dsReport names exactly the columns of its query.
+        Assert.Equal(ColumnNames(types), ReportFields("Taltelor.Validate.Report.rdlc"))
+        Assert.Equal(ColumnNames(log), ReportFields("Taltelor.Validate.AccessLog.rdlc"))
     End Sub
 
 End Class
