@@ -146,7 +146,7 @@ Class MainWindow
                 Else
                     ' The date is checked only in web mode. It is an exact comparison of the
                     ' ticket's StartDate with the selected calendar's StartDate.
-                    If uscImport.chkUseWeb.IsChecked AndAlso ticket.StartDate <> CType(uscImport.cboCalendar.SelectedValue, svcCalendarRef.DirCalendar).StartDate Then
+                    If uscImport.chkUseWeb.IsChecked AndAlso ticket.StartDate <> CType(uscImport.cboCalendar.SelectedItem, svcCalendarRef.DirCalendar).StartDate Then
                         lblStatus.Text = "Data inválida"
                         If Not chkAutoConfirm.IsChecked Then
                             bckColor.Color = ColorError

@@ -101,15 +101,12 @@ Public Class ReportWindow
 
         Try
 
-            ' The scope makes this client's channel current, so the AuthKey header added to
-            ' OperationContext.Current goes out with the call below. The date pickers are not
+            ' AddCredentials makes this client's channel current and adds the signed-in user's
+            ' AuthKey header, which goes out with the call below. The date pickers are not
             ' applied on this path.
             If connType = connTypes.Web Then
                 Dim webClient As New TicketClient
-                Dim scope As OperationContextScope = New OperationContextScope(webClient.InnerChannel)
-                Dim authKeyHeader As MessageHeader(Of String) = New MessageHeader(Of String)("YOUR-AUTH-KEY")
-                Dim authKeyMessage As MessageHeader = authKeyHeader.GetUntypedHeader("AuthKey", "http://tempuri.org/")
-                OperationContext.Current.OutgoingMessageHeaders.Add(authKeyMessage)
+                CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
                 Return webClient.GetTFValidateUsedReport(calendarUID)
             End If
 
@@ -214,10 +211,7 @@ Public Class ReportWindow
 
             If connType = connTypes.Web Then
                 Dim webClient As New TicketClient
-                Dim scope As OperationContextScope = New OperationContextScope(webClient.InnerChannel)
-                Dim authKeyHeader As MessageHeader(Of String) = New MessageHeader(Of String)("YOUR-AUTH-KEY")
-                Dim authKeyMessage As MessageHeader = authKeyHeader.GetUntypedHeader("AuthKey", "http://tempuri.org/")
-                OperationContext.Current.OutgoingMessageHeaders.Add(authKeyMessage)
+                CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
                 Return webClient.GetTFValidateAccessLog(calendarUID)
             End If
 

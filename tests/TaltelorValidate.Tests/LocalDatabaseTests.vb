@@ -66,7 +66,9 @@ Public Class LocalDatabaseTests
 
     Private Shared Function ReportFields(ByVal reportID As String) As String()
         Dim rdl As XNamespace = "http://schemas.microsoft.com/sqlserver/reporting/2008/01/reportdefinition"
-        Using stream = GetType(Taltelor.Validate.svcTicketRef.TicketClient).Assembly.GetManifestResourceStream(reportID)
+        ' Loaded for reflection only: the program's windows need WPF, which Mono lacks.
+        Dim program = Reflection.Assembly.ReflectionOnlyLoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TaltelorValidate.exe"))
+        Using stream = program.GetManifestResourceStream(reportID)
             Dim dataSet = XDocument.Load(stream).Descendants(rdl + "DataSet").Single(Function(d) d.@Name = "dsReport")
             Return dataSet.Descendants(rdl + "Field").Select(Function(f) f.@Name).ToArray()
         End Using
