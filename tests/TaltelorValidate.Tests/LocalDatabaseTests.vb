@@ -156,9 +156,7 @@ Public Class LocalDatabaseTests
         Assert.Equal("A2", dt.Rows.Cast(Of DataRow).Single()("Code"))
         Assert.IsType(Of Date)(dt.Rows(0)("UsedDate"))
 
-        Dim cmd As New SqlCeCommand("UPDATE Tickets SET UploadUsed = 0 WHERE UID = @UID", _cn)
-        AddParameters(cmd, {"@UID", dt.Rows(0)("UID")})
-        Assert.Equal(1, cmd.ExecuteNonQuery())
+        Assert.Equal(1, Execute("UPDATE Tickets SET UploadUsed = 0 WHERE UID = @UID", "@UID", dt.Rows(0)("UID")))
         Assert.Equal(0, Fill("SELECT UID, Code, UsedDate FROM Tickets WHERE Used = 1 AND UploadUsed = 1 ").Rows.Count)
     End Sub
 
