@@ -95,9 +95,9 @@ Namespace System.Data.SqlServerCe
         Protected Overrides Function Fill(ByVal dataTables() As DataTable, ByVal startRecord As Integer, ByVal maxRecords As Integer, ByVal command As IDbCommand, ByVal behavior As CommandBehavior) As Integer
             Fill = MyBase.Fill(dataTables, startRecord, maxRecords, command, behavior)
             For Each table In dataTables
-                For Each column In table.Columns.Cast(Of DataColumn).ToList()
+                For Each column In table.Columns.Cast(Of DataColumn).Where(Function(c) c.DataType Is GetType(String)).ToList()
                     Dim values = table.Rows.Cast(Of DataRow).Select(Function(r) SqlCeConnection.ReadValue(r(column))).ToList()
-                    If column.DataType IsNot GetType(String) OrElse Not values.Any(Function(v) TypeOf v Is Date) OrElse values.Any(Function(v) TypeOf v Is String) Then Continue For
+                    If Not values.Any(Function(v) TypeOf v Is Date) OrElse values.Any(Function(v) TypeOf v Is String) Then Continue For
                     Dim dates As New DataColumn(column.ColumnName & "_", GetType(Date))
                     table.Columns.Add(dates)
                     For i = 0 To values.Count - 1

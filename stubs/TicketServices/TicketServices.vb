@@ -61,7 +61,8 @@ Public Class TicketServices
 
     ''' <summary>"Model - Type", as the local reports label a ticket.</summary>
     Private Function Label(ByVal ticket As XElement) As String
-        Return TicketType(ticket).@CredentialModel & " - " & TicketType(ticket).@Name
+        Dim type = TicketType(ticket)
+        Return type.@CredentialModel & " - " & type.@Name
     End Function
 
     Private Shared Function Status(ByVal ticket As XElement) As svcTicketRef.SimpleTypesTicketStatus
