@@ -63,6 +63,9 @@ Partial Public Class ImportWindow
         Catch ex As Exception
             Me.Cursor = Input.Cursors.Arrow
             MessageBox.Show("Falha no sistema: " & ex.Message, "Login", MessageBoxButton.OK, MessageBoxImage.Exclamation)
+        Finally
+            ' A faulted client can only be aborted; Close would throw.
+            If client.State = CommunicationState.Faulted Then client.Abort() Else client.Close()
         End Try
 
     End Sub
@@ -70,10 +73,11 @@ Partial Public Class ImportWindow
     Sub LoadActivities()
         Try
 
-            Dim ac As New Taltelor.Validate.svcActivityRef.ActivityClient
+            Dim activities As List(Of Taltelor.Validate.svcActivityRef.DirActivity)
             ' The AuthKey header must be added before GetActiveByClient, the call that carries it.
-            AddCredentials(ac)
-            Dim activities = ac.GetActiveByClient(_User.Client.UID)
+            Using ac As New Taltelor.Validate.svcActivityRef.ActivityClient, scope As OperationContextScope = AddCredentials(ac)
+                activities = ac.GetActiveByClient(_User.Client.UID)
+            End Using
 
             ' Activity controls are enabled only after the list loads; on failure they stay
             ' disabled.
@@ -87,11 +91,13 @@ Partial Public Class ImportWindow
         End Try
     End Sub
 
-    Private Sub AddCredentials(ByRef Service As Object)
-        ' Service is late-bound, so whatever is passed must expose InnerChannel at run time.
+    Private Function AddCredentials(ByRef Service As Object) As OperationContextScope
+        ' Service is late-bound, so whatever is passed must expose InnerChannel at run time. The
+        ' caller disposes the returned scope after its call.
         Dim scope = New OperationContextScope(DirectCast(Service.InnerChannel, IContextChannel))
         Dim untypedMessageHeader = New ServiceModel.MessageHeader(Of String)(_User.AuthKey.ToString).GetUntypedHeader("AuthKey", "http://tempuri.org/")
         ServiceModel.OperationContext.Current.OutgoingMessageHeaders.Add(untypedMessageHeader)
-    End Sub
+        Return scope
+    End Function
 
 End Class

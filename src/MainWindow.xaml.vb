@@ -78,18 +78,25 @@ Class MainWindow
                     Exit Sub
                 End If
 
-                Dim srv As New svcTicketRef.TicketClient
-                uscImport.AddCredentials(srv)
-                ' The service may return Nothing. That case is shown as "Erro" below.
-                ticket = srv.GetTicketInfoByCode(uscImport.cboActivity.SelectedValue, txtTicketCode.Text)
+                ' The service may return Nothing, and a failed call gives Nothing too. That case is
+                ' shown as "Erro" below.
+                Try
+                    Using srv As New svcTicketRef.TicketClient, scope As ServiceModel.OperationContextScope = uscImport.AddCredentials(srv)
+                        ticket = srv.GetTicketInfoByCode(uscImport.cboActivity.SelectedValue, txtTicketCode.Text)
+                    End Using
+                Catch ex As Exception
+                    ticket = Nothing
+                End Try
 
             Else
                 Dim ds As DataTable = GetCode(txtTicketCode.text)
                 ' A local miss leaves this new TicketInfo with UID 0, which is reported as "Não
-                ' encontrado".
+                ' encontrado". A failed lookup (Nothing) is shown as "Erro".
                 ticket = New svcTicketRef.TicketInfo
 
-                If ds.Rows.Count > 0 Then
+                If ds Is Nothing Then
+                    ticket = Nothing
+                ElseIf ds.Rows.Count > 0 Then
                     Dim rw = ds.Rows(0)
                     ticket.UID = rw("UID")
                     ticket.CredentialCode = rw("Code")
@@ -170,12 +177,16 @@ Class MainWindow
                                 acceReg.ResourceID = System.Environment.MachineName
                                 acceReg.AccessDate = Now()
 
-                                Dim srv As New svcTicketRef.TicketClient
-                                uscImport.AddCredentials(srv)
-
                                 ' The code joins the recent strip only if the server accepted the
-                                ' access.
-                                If srv.RegisterAccess(acceReg) Then AddNewCode(lblTicketCode.Text)
+                                ' access. A failed call is shown as "Erro".
+                                Try
+                                    Using srv As New svcTicketRef.TicketClient, scope As ServiceModel.OperationContextScope = uscImport.AddCredentials(srv)
+                                        If srv.RegisterAccess(acceReg) Then AddNewCode(lblTicketCode.Text)
+                                    End Using
+                                Catch ex As Exception
+                                    lblStatus.Text = "Erro"
+                                    bckColor.Color = ColorError
+                                End Try
                             Else
                                 ' UpdateUsed returns True only when a row changed, so an unknown
                                 ' code adds nothing.
@@ -265,6 +276,9 @@ Class MainWindow
 
             Return False
         Catch ex As Exception
+            ' The ticket was not marked used, so it is shown as an error and not as active.
+            lblStatus.Text = "Erro"
+            bckColor.Color = ColorError
             Return False
         Finally
             If cn IsNot Nothing Then
@@ -422,7 +436,7 @@ Class MainWindow
                 ' filters them for its own types.
                 tblTiposModelos = tblResultado.DefaultView.ToTable(True, "CredentialModel", "TicketType")
 
-                Dim rowsTipo As DataRow() = tblTiposModelos.Select("CredentialModel = '" & rowModelo("CredentialModel") & "'")
+                Dim rowsTipo As DataRow() = tblTiposModelos.Select("CredentialModel = '" & Replace(rowModelo("CredentialModel"), "'", "''") & "'")
                 Dim rowCount As Integer = 0
                 For Each rowTipo In rowsTipo
 
@@ -440,7 +454,7 @@ Class MainWindow
 
                     ' Only used tickets are counted. A type with no Used = 1 row shows 0.
                     Dim qtdeUsed As Integer = 0
-                    Dim rowsResult As DataRow() = tblResultado.Select("CredentialModel = '" & rowModelo("CredentialModel") & "' AND TicketType = '" & rowTipo("TicketType") & "' AND Used = 1")
+                    Dim rowsResult As DataRow() = tblResultado.Select("CredentialModel = '" & Replace(rowModelo("CredentialModel"), "'", "''") & "' AND TicketType = '" & Replace(rowTipo("TicketType"), "'", "''") & "' AND Used = 1")
                     If rowsResult.Length > 0 Then
                         qtdeUsed = rowsResult(0)("Qtde")
                     End If

@@ -68,9 +68,9 @@ Public Class ReportWindow
             End Select
 
             ' Nothing means the loader already showed its error, or reportType matched no case;
-            ' the viewer then keeps what it showed before.
+            ' the viewer then keeps what it showed before and False is returned.
             If dtReport Is Nothing Then
-                Exit Function
+                Return False
             End If
 
             rptData = New ReportDataSource("dsReport", dtReport)
@@ -88,7 +88,7 @@ Public Class ReportWindow
 
         Catch exErr As Exception
             MessageBox.Show("Erro ao carregar relatório" & vbCrLf & exErr.Message, "Relatório", MessageBoxButton.OK, MessageBoxImage.Error)
-            LoadReport = True
+            LoadReport = False
         End Try
 
     End Function
@@ -102,12 +102,12 @@ Public Class ReportWindow
         Try
 
             ' AddCredentials makes this client's channel current and adds the signed-in user's
-            ' AuthKey header, which goes out with the call below. The date pickers are not
-            ' applied on this path.
+            ' AuthKey header, which goes out with the call below. The scope and the client are
+            ' disposed after it. The date pickers are not applied on this path.
             If connType = connTypes.Web Then
-                Dim webClient As New TicketClient
-                CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
-                Return webClient.GetTFValidateUsedReport(calendarUID)
+                Using webClient As New TicketClient, scope As OperationContextScope = CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
+                    Return webClient.GetTFValidateUsedReport(calendarUID)
+                End Using
             End If
 
             Dim isCe As Boolean = connType = connTypes.Ce
@@ -210,9 +210,9 @@ Public Class ReportWindow
         Try
 
             If connType = connTypes.Web Then
-                Dim webClient As New TicketClient
-                CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
-                Return webClient.GetTFValidateAccessLog(calendarUID)
+                Using webClient As New TicketClient, scope As OperationContextScope = CType(Owner, MainWindow).uscImport.AddCredentials(webClient)
+                    Return webClient.GetTFValidateAccessLog(calendarUID)
+                End Using
             End If
 
             Dim isCe As Boolean = connType = connTypes.Ce

@@ -118,7 +118,7 @@ Partial Public Class uscImport
 
             ' A server fault shows its own message; any other security failure shows a generic
             ' one.
-            If ex.InnerException.GetType Is GetType(System.ServiceModel.FaultException) Then
+            If ex.InnerException IsNot Nothing AndAlso ex.InnerException.GetType Is GetType(System.ServiceModel.FaultException) Then
 
                 MessageBox.Show(DirectCast(ex.InnerException, System.ServiceModel.FaultException).Message, "Login", MessageBoxButton.OK, MessageBoxImage.Exclamation)
 
@@ -131,6 +131,11 @@ Partial Public Class uscImport
         Catch ex As Exception
 
             MessageBox.Show("Falha no sistema: " & ex.Message, "Login", MessageBoxButton.OK, MessageBoxImage.Exclamation)
+
+        Finally
+
+            ' A faulted client can only be aborted; Close would throw.
+            If auth.State = CommunicationState.Faulted Then auth.Abort() Else auth.Close()
 
         End Try
 
@@ -147,10 +152,10 @@ Partial Public Class uscImport
 
     Public Sub LoadClients()
 
-        Dim bsnclient As New svcClientRef.ClientClient
-        AddCredentials(bsnclient)
-
-        Dim clientLst As List(Of svcClientRef.DirClient) = bsnclient.GetWithActiveActivity
+        Dim clientLst As List(Of svcClientRef.DirClient)
+        Using bsnclient As New svcClientRef.ClientClient, scope As OperationContextScope = AddCredentials(bsnclient)
+            clientLst = bsnclient.GetWithActiveActivity
+        End Using
         ' A user with no client (UID 0) gets a blank first entry, which is selected and loads no
         ' activities. Other users see only their own client.
         If Me._LoggedUser.Client.UID = 0 Then
@@ -175,10 +180,9 @@ Partial Public Class uscImport
             Exit Sub
         End If
 
-        Dim bsnActivity As New svcActivityRef.ActivityClient
-        AddCredentials(bsnActivity)
-
-        activitiesLst = bsnActivity.GetActiveByClient(cboClient.SelectedValue)
+        Using bsnActivity As New svcActivityRef.ActivityClient, scope As OperationContextScope = AddCredentials(bsnActivity)
+            activitiesLst = bsnActivity.GetActiveByClient(cboClient.SelectedValue)
+        End Using
 
         cboActivity.ItemsSource = activitiesLst
         cboActivity.SelectedIndex = 0
@@ -193,10 +197,9 @@ Partial Public Class uscImport
             Exit Sub
         End If
 
-        Dim bsnCalendar As New svcCalendarRef.CalendarClient
-        AddCredentials(bsnCalendar)
-
-        calendarLst = bsnCalendar.GetCalendarByActivity(CType(cboActivity.SelectedValue, Long))
+        Using bsnCalendar As New svcCalendarRef.CalendarClient, scope As OperationContextScope = AddCredentials(bsnCalendar)
+            calendarLst = bsnCalendar.GetCalendarByActivity(CType(cboActivity.SelectedValue, Long))
+        End Using
 
         ' Newest calendar first, so the default selection is the latest one.
         cboCalendar.ItemsSource = calendarLst.OrderByDescending(Function(x) x.StartDate)
@@ -243,14 +246,13 @@ Partial Public Class uscImport
 
             Dim activitiesLst As List(Of svcTicketTypeRef.DirTicketType)
 
-            Dim bsnType As New svcTicketTypeRef.TicketTypeClient
-            AddCredentials(bsnType)
-
-            If chkCalendarAll.IsChecked Then
-                activitiesLst = bsnType.GetTicketTypeByActivity(cboActivity.SelectedValue)
-            Else
-                activitiesLst = bsnType.GetTicketTypeByCalendar(cboCalendar.SelectedValue)
-            End If
+            Using bsnType As New svcTicketTypeRef.TicketTypeClient, scope As OperationContextScope = AddCredentials(bsnType)
+                If chkCalendarAll.IsChecked Then
+                    activitiesLst = bsnType.GetTicketTypeByActivity(cboActivity.SelectedValue)
+                Else
+                    activitiesLst = bsnType.GetTicketTypeByCalendar(cboCalendar.SelectedValue)
+                End If
+            End Using
 
             If Not activitiesLst Is Nothing Then
 
@@ -280,17 +282,19 @@ Partial Public Class uscImport
 
     ''' <summary>
     ''' OperationContext.Current belongs to the calling thread, so this must run on the thread that
-    ''' makes the calls. DoWork calls it for its own client. Service must expose InnerChannel.
+    ''' makes the calls. DoWork calls it for its own client. Service must expose InnerChannel. The
+    ''' caller disposes the returned scope after its calls, which restores the thread's context.
     ''' </summary>
-    Public Sub AddCredentials(ByRef Service As Object)
+    Public Function AddCredentials(ByRef Service As Object) As OperationContextScope
 
         Dim scope As New OperationContextScope(CType(Service.InnerChannel, IServiceChannel))
 
         Dim mh As New MessageHeader(Of String)(_LoggedUser.AuthKey.ToString())
         Dim untyped As MessageHeader = mh.GetUntypedHeader("AuthKey", "http://tempuri.org/")
         OperationContext.Current.OutgoingMessageHeaders.Add(untyped)
+        Return scope
 
-    End Sub
+    End Function
 
     Private Sub AddParameter(ByVal cmd As DbCommand, ByVal name As String, ByVal value As String)
 
@@ -318,7 +322,8 @@ Partial Public Class uscImport
     Private Sub chkImportAuto_Checked(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
 
         numImportTime.IsEnabled = True
-        SetImportStatus(ImportStatus.Wait)
+        ' A run in progress stays Active; its completion starts the countdown.
+        If _status <> ImportStatus.Active Then SetImportStatus(ImportStatus.Wait)
 
     End Sub
 
@@ -327,7 +332,8 @@ Partial Public Class uscImport
         numImportTime.IsEnabled = False
 
         timer.Stop()
-        SetImportStatus(ImportStatus.Inactive)
+        ' A run in progress stays Active, so the button still cancels it instead of starting another.
+        If _status <> ImportStatus.Active Then SetImportStatus(ImportStatus.Inactive)
 
     End Sub
 
@@ -413,7 +419,7 @@ Partial Public Class uscImport
         Dim reportMsg As String
 
         Dim ticketBsn As New svcTicketRef.TicketClient
-        AddCredentials(ticketBsn)
+        Dim scope As OperationContextScope = AddCredentials(ticketBsn)
 
         Dim tickets As List(Of svcTicketRef.TicketAccessImport)
 
@@ -555,8 +561,10 @@ Partial Public Class uscImport
         Finally
 
             ' Closes the connection on error. The cancel paths close it themselves before
-            ' returning.
+            ' returning. The scope and the client are released on every path.
             If conn.State = ConnectionState.Open Then conn.Close()
+            scope.Dispose()
+            If ticketBsn.State = CommunicationState.Faulted Then ticketBsn.Abort() Else ticketBsn.Close()
 
         End Try
 
@@ -593,9 +601,9 @@ Partial Public Class uscImport
         Dim result As ImportLog = CType(e.Result, ImportLog)
         ' Listeners are told only when the run changed at least one row.
         If result.QtdAdded + result.QtdRemoved > 0 Then RaiseEvent QuantityChanged()
-        ' Set after every run whatever its result, so later runs ask only for tickets newer than
-        ' the latest local UpdateDate.
-        _checkUpdDate = True
+        ' Only a run that went through every type lets later runs ask only for tickets newer than
+        ' the latest local UpdateDate. After a cancelled or failed run the next one fetches all.
+        _checkUpdDate = result.Success
 
     End Sub
 

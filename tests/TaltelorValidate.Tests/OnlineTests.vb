@@ -92,8 +92,7 @@ Public Class OnlineTests
     <Fact>
     Public Sub OnlineScanRegistersAccessOnce()
         Dim user = SignIn("portaria", "portaria123")
-        Dim srv As New svcTicketRef.TicketClient
-        Using AddCredentials(srv, user)
+        Using srv As New svcTicketRef.TicketClient, scope As OperationContextScope = AddCredentials(srv, user)
             Dim ticket = srv.GetTicketInfoByCode(10, "FV100002")
             Assert.Equal(50002L, ticket.UID)
             Assert.Equal(svcTicketRef.SimpleTypesTicketStatus.Active, ticket.TicketStatus)
