@@ -89,7 +89,7 @@ Class MainWindow
                 End Try
 
             Else
-                Dim ds As DataTable = GetCode(txtTicketCode.text)
+                Dim ds As DataTable = GetCode(txtTicketCode.Text)
                 ' A local miss leaves this new TicketInfo with UID 0, which is reported as "Não
                 ' encontrado". A failed lookup (Nothing) is shown as "Erro".
                 ticket = New svcTicketRef.TicketInfo
@@ -192,7 +192,7 @@ Class MainWindow
                                 ' code adds nothing.
                                 If UpdateUsed(lblTicketCode.Text) Then AddNewCode(lblTicketCode.Text)
                             End If
-                            txtTicketCode.text = ""
+                            txtTicketCode.Text = ""
                             Exit Sub
                         Else
                             _LastCode = lblTicketCode.Text
@@ -406,9 +406,8 @@ Class MainWindow
                 Exit Sub
             End If
 
-            Dim tblModelos As New DataTable
             ' The distinct model names become the outer groups.
-            tblModelos = tblResultado.DefaultView.ToTable(True, "CredentialModel")
+            Dim tblModelos As DataTable = tblResultado.DefaultView.ToTable(True, "CredentialModel")
 
             Dim pnlResults As New StackPanel
             Grid.SetColumn(pnlResults, 2)
@@ -431,10 +430,9 @@ Class MainWindow
                 grdResult.ColumnDefinitions.Add(New ColumnDefinition With {.Width = New GridLength(0, GridUnitType.Auto)})
                 grdResult.ColumnDefinitions.Add(New ColumnDefinition With {.Width = New GridLength(0, GridUnitType.Auto)})
 
-                Dim tblTiposModelos As New DataTable
                 ' This gives the same distinct model and type pairs on every pass. Each model then
                 ' filters them for its own types.
-                tblTiposModelos = tblResultado.DefaultView.ToTable(True, "CredentialModel", "TicketType")
+                Dim tblTiposModelos As DataTable = tblResultado.DefaultView.ToTable(True, "CredentialModel", "TicketType")
 
                 Dim rowsTipo As DataRow() = tblTiposModelos.Select("CredentialModel = '" & Replace(rowModelo("CredentialModel"), "'", "''") & "'")
                 Dim rowCount As Integer = 0
@@ -747,7 +745,7 @@ Class MainWindow
 
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add(New SqlParameter("@TicketUID", dr("UID")))
-                    cmd.Parameters.Add(New SqlParameter("@TicketStatusUID", 7))
+                    cmd.Parameters.Add(New SqlParameter("@TicketStatusUID", CInt(svcTicketRef.SimpleTypesTicketStatus.Used)))
 
                     cmd.ExecuteNonQuery()
 

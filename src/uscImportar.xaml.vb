@@ -172,7 +172,7 @@ Partial Public Class uscImport
 
     Public Sub LoadActivities()
 
-        Dim activitiesLst As New List(Of svcActivityRef.DirActivity)
+        Dim activitiesLst As List(Of svcActivityRef.DirActivity)
 
         ' The blank client entry has UID 0 and clears the activity list.
         If cboClient.SelectedValue Is Nothing OrElse cboClient.SelectedValue = 0 Then
@@ -191,7 +191,7 @@ Partial Public Class uscImport
 
     Public Sub LoadCalendars()
 
-        Dim calendarLst As New List(Of svcCalendarRef.DirCalendar)
+        Dim calendarLst As List(Of svcCalendarRef.DirCalendar)
         If cboActivity.SelectedValue Is Nothing Then
             cboCalendar.ItemsSource = Nothing
             Exit Sub
@@ -244,21 +244,21 @@ Partial Public Class uscImport
         pnlTicketTypes.Children.Clear()
         If cboCalendar.SelectedValue IsNot Nothing Then
 
-            Dim activitiesLst As List(Of svcTicketTypeRef.DirTicketType)
+            Dim ticketTypesLst As List(Of svcTicketTypeRef.DirTicketType)
 
             Using bsnType As New svcTicketTypeRef.TicketTypeClient, scope As OperationContextScope = AddCredentials(bsnType)
                 If chkCalendarAll.IsChecked Then
-                    activitiesLst = bsnType.GetTicketTypeByActivity(cboActivity.SelectedValue)
+                    ticketTypesLst = bsnType.GetTicketTypeByActivity(cboActivity.SelectedValue)
                 Else
-                    activitiesLst = bsnType.GetTicketTypeByCalendar(cboCalendar.SelectedValue)
+                    ticketTypesLst = bsnType.GetTicketTypeByCalendar(cboCalendar.SelectedValue)
                 End If
             End Using
 
-            If Not activitiesLst Is Nothing Then
+            If Not ticketTypesLst Is Nothing Then
 
                 Dim chbox As CheckBox
 
-                For Each item As svcTicketTypeRef.DirTicketType In activitiesLst
+                For Each item As svcTicketTypeRef.DirTicketType In ticketTypesLst
 
                     chbox = New CheckBox
 
@@ -579,7 +579,7 @@ Partial Public Class uscImport
     Private Sub bckImport_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bckImport.RunWorkerCompleted
 
         If e.Result.Status = "Cancelado" Then
-            lblStatus.Text = ("Importação cancelada!")
+            lblStatus.Text = "Importação cancelada!"
             imgStatus.Source = Resources.Item("imgFailed")
         ElseIf e.Result.Success Then
             lblStatus.Text = "Importação concluída com sucesso!"
